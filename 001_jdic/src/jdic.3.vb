@@ -441,24 +441,27 @@ Partial Public Class jdic
             no.Click, ne.Click, nu.Click, ni.Click, na.Click, _
             to1.Click, bi.Click, ba.Click, _
             do1.Click, de.Click, du.Click, di.Click, da.Click, _
-            zo.Click, ze.Click, zu.Click
+            zo.Click, ze.Click, zu.Click, _
+            btnlong.Click, bu.Click, be.Click, bo.Click, pa.Click, pi.Click, pu.Click, pe.Click, po.Click, _
+            la.Click, li.Click, lu.Click, le.Click, lo.Click, lya.Click, lyu.Click, lyo.Click, ltu.Click, _
+            ro.Click, wa.Click, wo.Click, n.Click, ga.Click, gi.Click, gu.Click, ge.Click, go.Click, za.Click, ji.Click
         ' Each kana button's Text is appended to the search box. sender is typed Object, so
         ' this call is late-bound and needs Option Strict Off.
         cmbSearch.Text &= sender.text
         cmbSearch.Focus()
     End Sub
 
-    Private Sub menuVKey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuVKey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuVKey.Click
         MenuVKey.Checked = Not (MenuVKey.Checked)
         pnlVKey.Visible = MenuVKey.Checked
     End Sub
 #End Region
 
-    Private Sub Menu_Imm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Imm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Imm.Click
         Menu_Imm.Checked = Not (Menu_Imm.Checked)
     End Sub
 
-    Private Sub MenuDonate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuDonate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuDonate.Click
         Dim frm As New donate
         frm.Text = MenuDonate.Text
         frm.ShowDialog()

@@ -96,6 +96,10 @@ Partial Public Class jdic
         Cursor.Current = Cursors.Default
     End Sub
 
+    Private Sub cmbSearch_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbSearch.KeyUp
+        If Menu_Imm.Checked Then Search_Keychar(e.KeyValue)
+    End Sub
+
     Private Sub cmbSearch_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSearch.GotFocus
         cmbSearch.SelectAll()
     End Sub
@@ -288,11 +292,11 @@ Partial Public Class jdic
         End If
     End Sub
 
-    Private Sub DataGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.CurrentCellChanged
         ShowWord(DataGrid1.CurrentRowIndex)
     End Sub
 
-    Private Sub DataGrid1_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGrid1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Resize
         ' At 368 px or less the columns are 105, 105 and 135. Wider grids split the extra width
         ' 1/4, 1/4 and 1/2. For example, 468 gives 130, 130 and 185. Integer division drops the
         ' remainder, so 101 extra px gives 25, 25 and 50.
@@ -312,7 +316,7 @@ Partial Public Class jdic
         End If
     End Sub
 
-    Private Sub btn_PGSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_PGSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_PGSearch.Click
         ' The connection stays closed while PGSearch is shown, and it is reopened before this form
         ' reappears.
         myConn.Close()
@@ -345,7 +349,7 @@ Partial Public Class jdic
         Application.StartupPath & DBName
     End Sub
 
-    Private Sub MenuJT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuJT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuJT.Click
         If MenuJT.Checked = False Then
             clear_data()
             MenuJT.Checked = True
@@ -375,7 +379,7 @@ Partial Public Class jdic
         End If
     End Sub
 
-    Private Sub MenuJE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuJE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuJE.Click
         If MenuJE.Checked = False Then
             clear_data()
             MenuJE.Checked = True
@@ -447,7 +451,7 @@ Partial Public Class jdic
         Return str
     End Function
 
-    Private Sub rdo_first_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rdo_first_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo_equal.CheckedChanged, rdo_first.CheckedChanged, rdo_last.CheckedChanged, rdo_all.CheckedChanged
 
         ' Unlike the Enter path, the text is searched as typed, without toHiragana.
         If cmbSearch.Text.Trim() <> "" Then search(cmbSearch.Text.Trim())
