@@ -33,6 +33,17 @@ Partial Public Class jdic
 	''' </summary>
 	Private components As System.ComponentModel.IContainer
 
+	''' <summary>
+	''' Form1_Load disposes the form when the database can't be opened. Mono's Form then still
+	''' sets the menu on the destroyed window, which throws; the form is gone, so that is passed over.
+	''' </summary>
+	Protected Overrides Sub OnCreateControl()
+		Try
+			MyBase.OnCreateControl()
+		Catch ex As NullReferenceException When IsDisposed
+		End Try
+	End Sub
+
 	Friend WithEvents MenuUser As System.Windows.Forms.MenuItem
 	Friend WithEvents DataGridTextBoxColumn1 As System.Windows.Forms.DataGridTextBoxColumn
 	Friend WithEvents DataSet1 As System.Data.DataSet
