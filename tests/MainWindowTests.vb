@@ -1,18 +1,11 @@
-Imports System.Reflection
-
 Public Class MainWindowTests
     Sub New()
         Reset()
     End Sub
 
-    ''' <summary>Raises a key event on a control, as the keyboard does.</summary>
-    Private Shared Sub Key(ByVal c As Control, ByVal handler As String, ByVal args As EventArgs)
-        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {args})
-    End Sub
-
     Private Shared Sub Enter(ByVal main As jdic, ByVal text As String)
         main.cmbSearch.Text = text
-        Key(main.cmbSearch, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+        Raise(main.cmbSearch, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
     End Sub
 
     <Fact>
@@ -97,10 +90,10 @@ Public Class MainWindowTests
         main.Menu_Imm.PerformClick()
         Assert.True(main.Menu_Imm.Checked)
         main.cmbSearch.Text = "inu"
-        Key(main.cmbSearch, "OnKeyUp", New KeyEventArgs(Keys.U))
+        Raise(main.cmbSearch, "OnKeyUp", New KeyEventArgs(Keys.U))
         Assert.Equal("いぬ 【 犬 】", main.lblWord.Text)
         main.cmbSearch.Text = ""
-        Key(main.cmbSearch, "OnKeyUp", New KeyEventArgs(Keys.Back))
+        Raise(main.cmbSearch, "OnKeyUp", New KeyEventArgs(Keys.Back))
         Assert.Equal("0", main.lblFound.Text)
     End Sub
 

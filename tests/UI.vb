@@ -68,6 +68,11 @@ Friend Module UI
         End Using
     End Function
 
+    ''' <summary>Raises a control's Click or key event through its protected On... method, as a user does.</summary>
+    Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
     ''' <summary>Types text into the search box and presses Enter, as the key handler sees it.</summary>
     Sub Search(ByVal main As jdic, ByVal text As String)
         main.cmbSearch.Text = text
