@@ -126,13 +126,12 @@ Public Class WindowTests
             Sub(f)
                 Assert.Equal("日本", f.lblWord.Text)
                 Assert.Equal("4", f.lblCount.Text)
-                Assert.Equal("------- Japanese Thai Database -------" & vbLf &
-                             "1. にほん 【 日本 】" & vbLf & "ญี่ปุ่น,ประเทศญี่ปุ่น" & vbLf &
-                             "2. にほんご 【 日本語 】" & vbLf & "ภาษาญี่ปุ่น" & vbLf &
-                             "3. にほんじん 【 日本人 】" & vbLf & "คนญี่ปุ่น" & vbLf & vbLf &
-                             "------- Thai Japanese Database -------" & vbLf &
-                             "4. ญี่ปุ่น" & vbLf & "にほん 【 日本 】" & vbLf,
-                             f.rtbQSearch.Text.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf))
+                Assert.Equal({"------- Japanese Thai Database -------",
+                              "1. にほん 【 日本 】", "ญี่ปุ่น,ประเทศญี่ปุ่น", "2. にほんご 【 日本語 】", "ภาษาญี่ปุ่น",
+                              "3. にほんじん 【 日本人 】", "คนญี่ปุ่น", "", "------- Thai Japanese Database -------",
+                              "4. ญี่ปุ่น", "にほん 【 日本 】", ""}, f.rtbQSearch.Lines)
+                f.rtbQSearch.Select(f.rtbQSearch.Text.IndexOf("日本 】"), 2)
+                Assert.Equal(Color.Red, f.rtbQSearch.SelectionColor)
             End Sub)
 
         main.txtQSearch.Text = " "

@@ -40,6 +40,9 @@ Public Class QSearch_Thread
                 End While
             End If
         Catch ex As Exception
+        Finally
+            ' Also when Qsearch aborts the thread: Mono, unlike Windows, keeps a dead thread's window.
+            frm.Close()
         End Try
     End Sub
 

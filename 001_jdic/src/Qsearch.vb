@@ -80,14 +80,14 @@ Public Class Qsearch
         i = 0
         ' Each row becomes one text block: reading, kanji in brackets, line break, Thai, line
         ' break.
-        sql = "SELECT yomikata & ' 【 ' & kanji & ' 】' & chr(13) & thai & chr(13) as J1 FROM [J] WHERE (yomikata Like ?) OR (kanji LIKE ?) OR (thai LIKE ?) ORDER BY yomikata"
+        sql = "SELECT yomikata & ' 【 ' & kanji & ' 】' & chr(13) & chr(10) & thai & chr(13) & chr(10) as J1 FROM [J] WHERE (yomikata Like ?) OR (kanji LIKE ?) OR (thai LIKE ?) ORDER BY yomikata"
         oleDsCmd = New OleDb.OleDbDataAdapter(sql, myConn)
         AddSearchParams(oleDsCmd.SelectCommand, Me.lblWord.Text)
         oleDsCmd.Fill(oleDS1)
         ' Only DBType 1 also searches the [T] table. Otherwise oleDS2 stays empty and is never
         ' read.
         If DBType = 1 Then
-            sql = "SELECT thai & chr(13) & yomikata & ' 【 ' & kanji & ' 】' & chr(13) as T1 FROM [T] WHERE (yomikata Like ?) OR (kanji LIKE ?) OR (thai LIKE ?) ORDER BY thai"
+            sql = "SELECT thai & chr(13) & chr(10) & yomikata & ' 【 ' & kanji & ' 】' & chr(13) & chr(10) as T1 FROM [T] WHERE (yomikata Like ?) OR (kanji LIKE ?) OR (thai LIKE ?) ORDER BY thai"
             oleDsCmd = New OleDb.OleDbDataAdapter(sql, myConn)
             AddSearchParams(oleDsCmd.SelectCommand, Me.lblWord.Text)
             oleDsCmd.Fill(oleDS2)
@@ -115,9 +115,10 @@ Public Class Qsearch
             For Each oleDR In oleDS1.Tables(0).Rows
                 rFound += 1
                 Me.rtbQSearch.AppendText(rFound & ". " & oleDR("J1"))
-                ' The case-sensitive Find selects the next occurrence of the term, so the
-                ' following line turns it red.
+                ' The case-sensitive Find finds the next occurrence of the term; it is selected
+                ' (Mono's Find selects nothing), so the following line turns it red.
                 i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                 Me.rtbQSearch.SelectionColor = Color.Red
             Next
             If DBType = 1 Then
@@ -126,6 +127,7 @@ Public Class Qsearch
                     rFound += 1
                     Me.rtbQSearch.AppendText(rFound & ". " & oleDR("T1"))
                     i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                    If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                     Me.rtbQSearch.SelectionColor = Color.Red
                 Next
             End If
@@ -147,6 +149,7 @@ Public Class Qsearch
                     rFound += 1
                     Me.rtbQSearch.AppendText(rFound & ". " & oleDR("J1"))
                     i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                    If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                     Me.rtbQSearch.SelectionColor = Color.Red
                     ' QSearch_Thread stops its loop once this value equals total.
                     thr.getValue(CInt(rFound))
@@ -157,6 +160,7 @@ Public Class Qsearch
                         rFound += 1
                         Me.rtbQSearch.AppendText(rFound & ". " & oleDR("T1"))
                         i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                        If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                         Me.rtbQSearch.SelectionColor = Color.Red
                         thr.getValue(CInt(rFound))
                     Next
