@@ -80,9 +80,7 @@ Public Class DialogTests
     Sub EmptyReadingOrMeaningShowsMessageAndWritesNothing()
         Dim main As jdic = OpenMain()
         Dim added As Message = Nothing, saved As Message = Nothing
-        Dim dialog As user = Nothing
         EditWords(main, Sub(f)
-                            dialog = f
                             f.txtKanji.Text = "寝る"
                             f.txtMeaning.Text = "นอน"
                             added = WhenMessage(DialogResult.OK)
@@ -92,9 +90,6 @@ Public Class DialogTests
                             saved = WhenMessage(DialogResult.OK)
                             f.btnSave.PerformClick()
                         End Sub)
-        ' The editor is not disposed by the program; the message box it owned would then be
-        ' finalized after the editor's fonts under Mono and fail in layout.
-        dialog.Dispose()
         Assert.Equal("Please enter the reading and the meaning.", added.Text)
         Assert.Equal("Add/Remove Word", added.Caption)
         Assert.Equal("Please enter the reading and the meaning.", saved.Text)

@@ -8,8 +8,8 @@ Public Class WindowTests
     End Sub
 
     ''' <summary>
-    ''' Runs act in the dialog that open shows, then disposes the dialog (under Mono, the finalizer
-    ''' of a form left undisposed can fail when the tests unload). A failure in act is thrown here.
+    ''' Runs act in the dialog that open shows; a failure in act is thrown here, outside the
+    ''' dialog's loop.
     ''' </summary>
     Private Shared Sub InDialog(Of T As Form)(ByVal open As Action, ByVal act As Action(Of T))
         Dim shown As T = Nothing
@@ -24,7 +24,6 @@ Public Class WindowTests
                         End Sub)
         open()
         Assert.True(shown IsNot Nothing, GetType(T).Name & " not shown")
-        shown.Dispose()
         If failed IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failed).Throw()
     End Sub
 

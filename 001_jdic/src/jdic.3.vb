@@ -347,6 +347,8 @@ Partial Public Class jdic
         frm.DBType = DBType
         frm.Text = MenuUser.Text
         frm.ShowDialog()
+        ' Disposed here: under Mono, a closed dialog left to the finalizer fails on a message box it owned.
+        frm.Dispose()
 
         myConn.Open()
         If DBType = 2 Then LoadDataViewJE() Else LoadDataViewJT()
@@ -425,6 +427,7 @@ Partial Public Class jdic
         Me.Hide()
         frm.chk_romaji = chk_romaji.Checked
         frm.ShowDialog()
+        frm.Dispose()
         myConn.Open()
         Me.Show()
     End Sub
