@@ -3,29 +3,24 @@ Public Class MainWindowTests
         Reset()
     End Sub
 
-    Private Shared Sub Enter(ByVal main As jdic, ByVal text As String)
-        main.cmbSearch.Text = text
-        Raise(main.cmbSearch, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
-    End Sub
-
     <Fact>
     Sub SearchShowsWordTypeMeaningsPictureAndRecent()
         Dim main As jdic = OpenMain()
-        Enter(main, "neko")
+        Search(main, "neko")
         Assert.Equal("1", main.lblFound.Text)
         Assert.Equal("ねこ 【 猫 】", main.lblWord.Text)
         Assert.Equal("n", main.lblType.Text)
         Assert.Equal("1. แมว" & vbCrLf, main.lblMean.Text)
         Assert.NotNull(main.PictureBox1.Image)
         Assert.Equal("猫", main.cmbSearch.Items(0))
-        Enter(main, "ありがとう")
+        Search(main, "ありがとう")
         Assert.Equal("ありがとう", main.lblWord.Text)
         Assert.Null(main.PictureBox1.Image)
-        Enter(main, "とる")
+        Search(main, "とる")
         Assert.StartsWith("1. หยิบ" & vbCrLf & "2. จับ", main.lblMean.Text)
         Assert.Contains("14. ครอบครอง", main.lblMean.Text)
         Assert.Equal(ScrollBars.Both, main.lblMean.ScrollBars)
-        Enter(main, "zzz")
+        Search(main, "zzz")
         Assert.Equal("0", main.lblFound.Text)
     End Sub
 
@@ -33,25 +28,25 @@ Public Class MainWindowTests
     Sub RecentListKeepsTenNewestFirst()
         Sql("jdic.mdb", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 10) INSERT INTO last (word) SELECT 'w' || i FROM n")
         Dim main As jdic = OpenMain()
-        Enter(main, "inu")
+        Search(main, "inu")
         Assert.Equal(10, main.cmbSearch.Items.Count)
         Assert.Equal("犬", main.cmbSearch.Items(0))
         Assert.Equal("w10", main.cmbSearch.Items(1))
         Assert.False(main.cmbSearch.Items.Contains("w1"))
-        Enter(main, "w10")
-        Enter(main, "inu")
+        Search(main, "w10")
+        Search(main, "inu")
         Assert.Equal(1, main.cmbSearch.Items.Cast(Of Object).Count(Function(w) w.Equals("犬")))
     End Sub
 
     <Fact>
     Sub ThaiWordListsJapaneseWordsAndReadings()
         Dim main As jdic = OpenMain()
-        Enter(main, "กิน")
+        Search(main, "กิน")
         Assert.Equal("กิน", main.lblWord.Text)
         Assert.Equal("1. 食べる 【 たべる 】" & vbCrLf & "2. 食う 【 くう 】" & vbCrLf, main.lblMean.Text)
-        Enter(main, "กาแฟ")
+        Search(main, "กาแฟ")
         Assert.Equal("1. コーヒー" & vbCrLf, main.lblMean.Text)
-        Enter(main, "แมว")
+        Search(main, "แมว")
         Assert.NotNull(main.PictureBox1.Image)
         Assert.Equal("แมว", main.cmbSearch.Items(0))
     End Sub
@@ -59,7 +54,7 @@ Public Class MainWindowTests
     <Fact>
     Sub MatchOptionsSearchAgain()
         Dim main As jdic = OpenMain()
-        Enter(main, "にほん")
+        Search(main, "にほん")
         Assert.Equal("1", main.lblFound.Text)
         main.rdo_first.Checked = True
         Assert.Equal("3", main.lblFound.Text)
@@ -78,8 +73,8 @@ Public Class MainWindowTests
     <Fact>
     Sub PastSearchPickedIsSearchedAgain()
         Dim main As jdic = OpenMain()
-        Enter(main, "neko")
-        Enter(main, "inu")
+        Search(main, "neko")
+        Search(main, "inu")
         main.cmbSearch.SelectedIndex = 1
         Assert.Equal("ねこ 【 猫 】", main.lblWord.Text)
     End Sub
@@ -101,9 +96,9 @@ Public Class MainWindowTests
     Sub RomajiShowsReadingsInRomaji()
         Dim main As jdic = OpenMain()
         main.chk_romaji.Checked = True
-        Enter(main, "がっこう")
+        Search(main, "がっこう")
         Assert.Equal("gakkou 【 学校 】", main.lblWord.Text)
-        Enter(main, "แมว")
+        Search(main, "แมว")
         Assert.Equal("1. 猫 【 neko 】" & vbCrLf, main.lblMean.Text)
     End Sub
 
@@ -111,7 +106,7 @@ Public Class MainWindowTests
     Sub PickedGridRowIsShown()
         Dim main As jdic = OpenMain()
         main.rdo_first.Checked = True
-        Enter(main, "nihon")
+        Search(main, "nihon")
         main.DataGrid1.CurrentCell = New DataGridCell(2, 0)
         Assert.Equal("にほんじん 【 日本人 】", main.lblWord.Text)
     End Sub
@@ -125,13 +120,13 @@ Public Class MainWindowTests
         main.Dispose()
         main = OpenMain()
         Assert.True(main.MenuJE.Checked)
-        Enter(main, "inu")
+        Search(main, "inu")
         Assert.Equal("1. dog" & vbCrLf, main.lblMean.Text)
-        Enter(main, "แมว")
+        Search(main, "แมว")
         Assert.Equal("0", main.lblFound.Text)
         main.MenuJT.PerformClick()
         Assert.Equal(1L, Sql("jdic.mdb", "SELECT DBDic FROM Config"))
-        Enter(main, "inu")
+        Search(main, "inu")
         Assert.Equal("1. สุนัข" & vbCrLf & "2. หมา" & vbCrLf, main.lblMean.Text)
     End Sub
 

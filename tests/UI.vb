@@ -73,9 +73,14 @@ Friend Module UI
         GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 
-    ''' <summary>Types text into the search box and presses Enter, as the key handler sees it.</summary>
+    ''' <summary>Presses Enter in a box, as the keyboard does.</summary>
+    Sub Enter(ByVal c As Control)
+        Raise(c, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    ''' <summary>Types text into the search box and presses Enter.</summary>
     Sub Search(ByVal main As jdic, ByVal text As String)
         main.cmbSearch.Text = text
-        main.Search_Keychar(13)
+        Enter(main.cmbSearch)
     End Sub
 End Module

@@ -3,10 +3,6 @@ Public Class WindowTests
         Reset()
     End Sub
 
-    Private Shared Sub Enter(ByVal c As Control)
-        Raise(c, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
-    End Sub
-
     ''' <summary>
     ''' Runs act in the dialog that open shows; a failure in act is thrown here, outside the
     ''' dialog's loop.
