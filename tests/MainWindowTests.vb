@@ -109,6 +109,13 @@ Public Class MainWindowTests
         Search(main, "nihon")
         main.DataGrid1.CurrentCell = New DataGridCell(2, 0)
         Assert.Equal("にほんじん 【 日本人 】", main.lblWord.Text)
+        ' After a search that finds nothing, the grid draws the rows of the next one, and a click takes a row.
+        Search(main, "zzz")
+        Search(main, "ne")
+        Assert.Equal(2, main.DataGrid1.VisibleRowCount)
+        main.DataGrid1.Focus()
+        main.DataGrid1.CurrentCell = New DataGridCell(1, 0)
+        Assert.Equal("ねこじた", main.lblWord.Text)
     End Sub
 
     <Fact>

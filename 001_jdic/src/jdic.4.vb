@@ -54,6 +54,9 @@ Partial Public Class jdic
     Private Sub search(ByVal str As String)
 
         str = wildcard(str)
+        ' Mono's DataGrid stops drawing the rows of a view it already shows once that view's rows
+        ' change, so each search binds the grid anew.
+        DataGrid1.DataSource = Nothing
         If DBType = 2 Then
             FilterJE(str)
         Else
