@@ -80,14 +80,14 @@ Public Class Qsearch
         i = 0
         ' Each row becomes one text block: reading, kanji in brackets, line break, Thai, line
         ' break.
-        sql = "SELECT yomikata & ' 【 ' & kanji & ' 】' & chr(13) & chr(10) & thai & chr(13) & chr(10) as J1 FROM [J] WHERE (yomikata Like ?) OR (kanji LIKE ?) OR (thai LIKE ?) ORDER BY yomikata"
+        sql = "SELECT yomikata & ' 【 ' & kanji & ' 】' & chr(13) & thai & chr(13) as J1 FROM [J] WHERE (yomikata Like ?) OR (kanji LIKE ?) OR (thai LIKE ?) ORDER BY yomikata"
         oleDsCmd = New OleDb.OleDbDataAdapter(sql, myConn)
         AddSearchParams(oleDsCmd.SelectCommand, Me.lblWord.Text)
         oleDsCmd.Fill(oleDS1)
         ' Only DBType 1 also searches the [T] table. Otherwise oleDS2 stays empty and is never
         ' read.
         If DBType = 1 Then
-            sql = "SELECT thai & chr(13) & chr(10) & yomikata & ' 【 ' & kanji & ' 】' & chr(13) & chr(10) as T1 FROM [T] WHERE (yomikata Like ?) OR (kanji LIKE ?) OR (thai LIKE ?) ORDER BY thai"
+            sql = "SELECT thai & chr(13) & yomikata & ' 【 ' & kanji & ' 】' & chr(13) as T1 FROM [T] WHERE (yomikata Like ?) OR (kanji LIKE ?) OR (thai LIKE ?) ORDER BY thai"
             oleDsCmd = New OleDb.OleDbDataAdapter(sql, myConn)
             AddSearchParams(oleDsCmd.SelectCommand, Me.lblWord.Text)
             oleDsCmd.Fill(oleDS2)
@@ -104,6 +104,8 @@ Public Class Qsearch
         End If
         ' For example, 1234 shows as "1,234" and 0 as "0".
         Me.lblCount.Text = Format(total, "###,##0")
+        ' Mono's RichTextBox breaks no line on a lone chr(13), so each row's chr(13) is appended as
+        ' CR LF.
         ' Under 300 rows the list is filled directly. At 300 or more a progress thread runs while
         ' it fills.
         If total < 300 Then
@@ -114,7 +116,7 @@ Public Class Qsearch
             End If
             For Each oleDR In oleDS1.Tables(0).Rows
                 rFound += 1
-                Me.rtbQSearch.AppendText(rFound & ". " & oleDR("J1"))
+                Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("J1"), vbCr, vbCrLf))
                 ' The case-sensitive Find finds the next occurrence of the term; it is selected
                 ' (Mono's Find selects nothing), so the following line turns it red.
                 i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
@@ -125,7 +127,7 @@ Public Class Qsearch
                 Me.rtbQSearch.AppendText(vbCrLf & "------- Thai Japanese Database -------" & vbCrLf)
                 For Each oleDR In oleDS2.Tables(0).Rows
                     rFound += 1
-                    Me.rtbQSearch.AppendText(rFound & ". " & oleDR("T1"))
+                    Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("T1"), vbCr, vbCrLf))
                     i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
                     If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                     Me.rtbQSearch.SelectionColor = Color.Red
@@ -147,7 +149,7 @@ Public Class Qsearch
                 End If
                 For Each oleDR In oleDS1.Tables(0).Rows
                     rFound += 1
-                    Me.rtbQSearch.AppendText(rFound & ". " & oleDR("J1"))
+                    Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("J1"), vbCr, vbCrLf))
                     i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
                     If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                     Me.rtbQSearch.SelectionColor = Color.Red
@@ -158,7 +160,7 @@ Public Class Qsearch
                     Me.rtbQSearch.AppendText(vbCrLf & "------- Thai Japanese Database -------" & vbCrLf)
                     For Each oleDR In oleDS2.Tables(0).Rows
                         rFound += 1
-                        Me.rtbQSearch.AppendText(rFound & ". " & oleDR("T1"))
+                        Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("T1"), vbCr, vbCrLf))
                         i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
                         If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                         Me.rtbQSearch.SelectionColor = Color.Red
