@@ -136,6 +136,22 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Sub CrossSearchOf300RowsListsEachOnItsLines()
+        Sql("jdic.mdb", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 300) INSERT INTO J SELECT '猫' || i, 'ねこ' || i, 'แมว ' || i, 'n' FROM n")
+        Dim main As jdic = OpenMain()
+        main.txtQSearch.Text = "猫"
+        InDialog(Of Qsearch)(Sub() Enter(main.txtQSearch),
+            Sub(f)
+                Assert.Equal("302", f.lblCount.Text)
+                Assert.Equal(608, f.rtbQSearch.Lines.Length)
+                Assert.Equal({"1. ねこ 【 猫 】", "แมว"}, f.rtbQSearch.Lines.Skip(1).Take(2).ToArray())
+                Assert.Equal({"302. แมว", "ねこ 【 猫 】", ""}, f.rtbQSearch.Lines.Skip(605).ToArray())
+                f.rtbQSearch.Select(f.rtbQSearch.Text.LastIndexOf("猫"), 1)
+                Assert.Equal(Color.Red, f.rtbQSearch.SelectionColor)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub PasteSearchSplitsParagraph()
         Sql("jdic.mdb", "INSERT INTO J VALUES ('猫', 'ねこ', 'แมวตัวผู้', 'n')")
         Dim main As jdic = OpenMain()

@@ -142,28 +142,36 @@ Public Class Qsearch
                 del = New ThreadStart(AddressOf thr.Process)
                 bQThread = New System.Threading.Thread(del)
                 bQThread.Start()
-                If DBType = 1 Then
-                    Me.rtbQSearch.AppendText("------- Japanese Thai Database -------" & vbCrLf)
-                Else
-                    Me.rtbQSearch.AppendText("------- Japanese English Database -------" & vbCrLf)
-                End If
+                SyncLock thr
+                    If DBType = 1 Then
+                        Me.rtbQSearch.AppendText("------- Japanese Thai Database -------" & vbCrLf)
+                    Else
+                        Me.rtbQSearch.AppendText("------- Japanese English Database -------" & vbCrLf)
+                    End If
+                End SyncLock
                 For Each oleDR In oleDS1.Tables(0).Rows
                     rFound += 1
-                    Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("J1"), vbCr, vbCrLf))
-                    i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
-                    If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
-                    Me.rtbQSearch.SelectionColor = Color.Red
+                    SyncLock thr
+                        Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("J1"), vbCr, vbCrLf))
+                        i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                        If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
+                        Me.rtbQSearch.SelectionColor = Color.Red
+                    End SyncLock
                     ' QSearch_Thread stops its loop once this value equals total.
                     thr.getValue(CInt(rFound))
                 Next
                 If DBType = 1 Then
-                    Me.rtbQSearch.AppendText(vbCrLf & "------- Thai Japanese Database -------" & vbCrLf)
+                    SyncLock thr
+                        Me.rtbQSearch.AppendText(vbCrLf & "------- Thai Japanese Database -------" & vbCrLf)
+                    End SyncLock
                     For Each oleDR In oleDS2.Tables(0).Rows
                         rFound += 1
-                        Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("T1"), vbCr, vbCrLf))
-                        i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
-                        If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
-                        Me.rtbQSearch.SelectionColor = Color.Red
+                        SyncLock thr
+                            Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("T1"), vbCr, vbCrLf))
+                            i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                            If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
+                            Me.rtbQSearch.SelectionColor = Color.Red
+                        End SyncLock
                         thr.getValue(CInt(rFound))
                     Next
                 End If
