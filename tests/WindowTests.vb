@@ -167,11 +167,31 @@ Public Class WindowTests
 
     <Fact>
     Sub DonateShowsTextAndPaypalImage()
-        Dim main As jdic = OpenMain()
-        InDialog(Of donate)(AddressOf main.MenuDonate.PerformClick,
-            Sub(f)
-                Assert.StartsWith("โปรแกรมพจนานุกรมญี่ปุ่น-ไทย", f.txt_donate.Text)
-                Assert.Equal(New Size(62, 31), f.pic_paypal.Image.Size)
-            End Sub)
+        ' The browser is the desktop's: a fake xdg-open first in PATH records the page it is given.
+        Dim opener As String = IO.Path.Combine(Application.StartupPath, "opener")
+        Dim url As String = IO.Path.Combine(opener, "url")
+        IO.Directory.CreateDirectory(opener)
+        IO.File.Delete(url)
+        IO.File.WriteAllText(IO.Path.Combine(opener, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & url & "'" & vbLf)
+        System.Diagnostics.Process.Start("chmod", "+x " & IO.Path.Combine(opener, "xdg-open")).WaitForExit()
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", opener & ":" & path)
+        Try
+            Dim main As jdic = OpenMain()
+            InDialog(Of donate)(AddressOf main.MenuDonate.PerformClick,
+                Sub(f)
+                    Assert.StartsWith("โปรแกรมพจนานุกรมญี่ปุ่น-ไทย", f.txt_donate.Text)
+                    Assert.Equal(New Size(62, 31), f.pic_paypal.Image.Size)
+                    Raise(f.pic_paypal, "OnClick", EventArgs.Empty)
+                End Sub)
+            Assert.True(main.Visible)
+            For n As Integer = 1 To 100
+                If IO.File.Exists(url) Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Assert.Equal("http://www.jdic.example/donate.html" & vbLf, IO.File.ReadAllText(url))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
     End Sub
 End Class
