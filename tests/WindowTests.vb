@@ -133,12 +133,9 @@ Public Class WindowTests
         Dim seen = WhenMessage(DialogResult.OK)
         Enter(main.txtQSearch)
         Assert.Equal("Please enter character at least 1 character", seen.Text)
-    End Sub
 
-    <Fact>
-    Sub CrossSearchOf300RowsListsEachOnItsLines()
+        ' 300 rows or more are listed while the progress window runs on its own thread.
         Sql("jdic.mdb", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 300) INSERT INTO J SELECT '猫' || i, 'ねこ' || i, 'แมว ' || i, 'n' FROM n")
-        Dim main As jdic = OpenMain()
         main.txtQSearch.Text = "猫"
         InDialog(Of Qsearch)(Sub() Enter(main.txtQSearch),
             Sub(f)
