@@ -9,6 +9,8 @@ Public Class RomajiTests
         Assert.Equal("ほん", Romaji.toHiragana("hon"))
         Assert.Equal("かk", Romaji.toHiragana("kak"))
         Assert.Equal("xyz", Romaji.toHiragana("xyz"))
+        Assert.Equal("ねこ いぬ", Romaji.toHiragana("neko inu"))
+        Assert.Equal("きっぷ", Romaji.toHiragana("kiltupu"))
     End Sub
 
     <Fact>
@@ -19,5 +21,7 @@ Public Class RomajiTests
         Assert.Equal("koohii", Romaji.toRomaji("コーヒー"))
         Assert.Equal("shinbun", Romaji.toRomaji("しんぶん"))
         Assert.Equal("tsu", Romaji.toRomaji("っ"))
+        Assert.Equal("shucchou", Romaji.toRomaji("しゅっちょう"))
+        Assert.Equal(New String("a"c, 300), Romaji.toRomaji(New String("あ"c, 300)))
     End Sub
 End Class

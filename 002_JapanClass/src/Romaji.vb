@@ -4,9 +4,7 @@ Public Class Romaji
     ''' Japanese locale &amp;H411, so the lookups below only ever see hiragana.
     ''' </summary>
     Public Shared Function toRomaji(ByVal value As String) As String
-        ' s is a Byte, so only character positions 0 to 255 can be reached. With the default
-        ' integer overflow checks, stepping s past 255 raises OverflowException.
-        Dim s As Byte '測定対象の文字列の何番目の文字が対象なのか
+        Dim s As Integer '測定対象の文字列の何番目の文字が対象なのか
         Dim stmp As String 'ひらがなに変換後のデータを一時的に格納
         '
         Dim ret As String '返却用(ローマ字用データ)
@@ -84,10 +82,11 @@ Public Class Romaji
                             'その後に続ける
                             Dim romajiWork As String 'ローマ字拗音データをここに一度転送
                             romajiWork = char2Romaji(CStr(stmp.ToCharArray()(s + 1)))
-                            ' っ copies the first letter of the next kana's romaji. "っか" gives
-                            ' "k" + "ka" = "kka", and "っち" gives "c" + "chi" = "cchi".
-                            ret += CStr(romajiWork.ToCharArray()(0)) & romajiWork
-                            s += 2
+                            ' っ gives the first letter of the next kana's romaji and leaves that
+                            ' kana, with a small kana or ー after it, to the next pass. "っか"
+                            ' gives "k" + "ka" = "kka", and "っちょ" gives "c" + "cho" = "ccho".
+                            ret += CStr(romajiWork.ToCharArray()(0))
+                            s += 1
                         Else
                             '変換して、変換後データを保存
                             ret += char2Romaji(CStr(stmp.ToCharArray()(s)))
@@ -578,7 +577,7 @@ Public Class Romaji
                 Romanji2Hira = "っ"
 
             Case "-"
-                Romanji2Hira = "～"
+                Romanji2Hira = "ー"
             Case "tsa"
                 Romanji2Hira = "つぁ"
             Case "tse"
@@ -651,20 +650,27 @@ Public Class Romaji
         cnvWork = ""
         charV = ""
         For i = 0 To CShort(romaji.Length - 1)
-            ' Only a match clears charV. Once it holds a prefix that no case can complete,
-            ' such as "x", every later letter is added to it and comes back unconverted at the
-            ' end.
             charV = charV & romaji.ToCharArray(i, 1)(0)
             ' An empty result means charV is still an incomplete syllable, so letters keep
             ' piling up. For "kya", the buffers "k", "ky" and "kya" are tried in turn, and
             ' only the last gives "きゃ".
             cnvWork = Romanji2Hira(charV)
+            ' No case is longer than three letters, and a vowel or "-" only ever ends one, so a
+            ' buffer that matches none and holds three letters, or anything but consonants, such
+            ' as " " or "xka", can never match. Its first character is kept as typed (an "n" as
+            ' ん) and the rest is tried again, so "xka" gives "xか".
+            Do While cnvWork = "" AndAlso (charV.Length = 3 OrElse charV Like "*[!bcdfghjklmnpqrstvwxyz]*")
+                ret = ret & If(charV.StartsWith("n"), "ん", charV.Substring(0, 1))
+                charV = charV.Substring(1)
+                cnvWork = Romanji2Hira(charV)
+            Loop
             ' Romanji2Hira gives "っ" for a doubled consonant such as "kk". Only the first
             ' letter is dropped, so the second one starts the next syllable. Typing "kka"
             ' tries "k" (no match), then "kk" (っ, keeping "k"), then "ka" (か), giving "っか".
+            ' "ltu" is a whole syllable, so nothing of it is kept.
             If cnvWork = "っ" Then
                 ret = ret & cnvWork
-                charV = charV.ToCharArray(0, 1)(0)
+                If charV.Length = 2 Then charV = charV.ToCharArray(0, 1)(0) Else charV = ""
             ElseIf cnvWork = "ん0" Then
                 ' "ん0" means an "n" was followed by a consonant other than n or y. Only ん is
                 ' emitted, and the consonant at index 1 is kept, so "nka" becomes "んか".
