@@ -94,10 +94,16 @@ Public Class MainWindowTests
 
     <Fact>
     Sub RomajiShowsReadingsInRomaji()
+        Sql("jdic.mdb", "UPDATE J SET kanji = '' WHERE yomikata = 'ありがとう'")
+        Sql("jdic.mdb", "INSERT INTO JPicture SELECT 'ありがとう', '', picture FROM JPicture")
         Dim main As jdic = OpenMain()
         main.chk_romaji.Checked = True
         Search(main, "がっこう")
         Assert.Equal("gakkou 【 学校 】", main.lblWord.Text)
+        ' A word with no kanji finds its picture by its kana, not by the romaji shown.
+        Search(main, "arigatou")
+        Assert.Equal("arigatou", main.lblWord.Text)
+        Assert.NotNull(main.PictureBox1.Image)
         Search(main, "แมว")
         Assert.Equal("1. 猫 【 neko 】" & vbCrLf, main.lblMean.Text)
     End Sub

@@ -154,9 +154,9 @@ Public Class WindowTests
         Dim main As jdic = OpenMain()
         InDialog(Of PGSearch)(AddressOf main.btn_PGSearch.PerformClick,
             Sub(f)
-                f.txt_Jap.Text = " 日本語と猫x" & vbCrLf & "ありがとうねこじ "
+                f.txt_Jap.Text = " 日本語と[猫x" & vbCrLf & "ありがとうねこじ "
                 f.btn_Start.PerformClick()
-                Assert.Equal("日本語 [にほんご ] ภาษาญี่ปุ่น" & vbCrLf & "と" & vbCrLf &
+                Assert.Equal("日本語 [にほんご ] ภาษาญี่ปุ่น" & vbCrLf & "と[" & vbCrLf &
                              "猫 [ねこ ] แมว" & vbCrLf & "猫 [ねこ ] แมวตัวผู้" & vbCrLf & "x" & vbCrLf & vbCrLf &
                              "ありがとう  ขอบคุณ" & vbCrLf & "ねこじ", f.txt_Thai.Text)
             End Sub)

@@ -97,13 +97,14 @@ Public Class PGSearch
         Loop
     End Sub
     Private Function Count(ByVal str As String) As Integer
-        ' The trailing % makes this a prefix match. Each call replaces the filter that Word sets.
-        DvJ.RowFilter = "(kanji like '" & str.Replace("'", "''") & "%')"
+        ' The trailing % makes this a prefix match; the text's own *, %, [ and ] are put in
+        ' brackets, so they match as themselves. Each call replaces the filter that Word sets.
+        DvJ.RowFilter = "(kanji like '" & System.Text.RegularExpressions.Regex.Replace(str.Replace("'", "''"), "[*%\[\]]", "[$0]") & "%')"
         Return DvJ.Count
     End Function
     Private Function Word(ByVal str As String) As String
         Dim Thairow As DataRow
-        Dim i As Byte
+        Dim i As Integer
         Dim TWord As String = ""
         DvJ.RowFilter = "(kanji = '" & str.Replace("'", "''") & "')"
         ' With no exact key the input comes back as is, which chkword uses to detect unknown text.

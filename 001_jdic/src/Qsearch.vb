@@ -117,9 +117,10 @@ Public Class Qsearch
             For Each oleDR In oleDS1.Tables(0).Rows
                 rFound += 1
                 Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("J1"), vbCr, vbCrLf))
-                ' The case-sensitive Find finds the next occurrence of the term; it is selected
-                ' (Mono's Find selects nothing), so the following line turns it red.
-                i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                ' Find, which ignores case as the query's LIKE does, finds the next occurrence of
+                ' the term; it is selected (Mono's Find selects nothing), so the following line
+                ' turns it red.
+                i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.None)
                 If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                 Me.rtbQSearch.SelectionColor = Color.Red
             Next
@@ -128,7 +129,7 @@ Public Class Qsearch
                 For Each oleDR In oleDS2.Tables(0).Rows
                     rFound += 1
                     Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("T1"), vbCr, vbCrLf))
-                    i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                    i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.None)
                     If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                     Me.rtbQSearch.SelectionColor = Color.Red
                 Next
@@ -153,7 +154,7 @@ Public Class Qsearch
                     rFound += 1
                     SyncLock thr
                         Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("J1"), vbCr, vbCrLf))
-                        i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                        i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.None)
                         If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                         Me.rtbQSearch.SelectionColor = Color.Red
                     End SyncLock
@@ -168,7 +169,7 @@ Public Class Qsearch
                         rFound += 1
                         SyncLock thr
                             Me.rtbQSearch.AppendText(Replace(rFound & ". " & oleDR("T1"), vbCr, vbCrLf))
-                            i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.MatchCase)
+                            i = Me.rtbQSearch.Find(Me.lblWord.Text, i + Me.lblWord.Text.Length, RichTextBoxFinds.None)
                             If i >= 0 Then Me.rtbQSearch.Select(i, Me.lblWord.Text.Length)
                             Me.rtbQSearch.SelectionColor = Color.Red
                         End SyncLock

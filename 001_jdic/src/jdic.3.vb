@@ -129,6 +129,8 @@ Partial Public Class jdic
     End Sub
 
     Private Sub FilterJT(ByVal str As String)
+        ' A quote in the text is doubled, so it stays inside the filter's string literals.
+        str = str.Replace("'", "''")
         ' The input is tried in both hiragana and katakana against reading and kanji. 1041 is
         ' the Japanese locale ID, passed so StrConv applies the kana conversion. For example,
         ' "かな" also matches "カナ".
@@ -171,6 +173,7 @@ Partial Public Class jdic
     ''' Same kana matching as FilterJT, but with no Thai fallback when nothing matches.
     ''' </summary>
     Private Sub FilterJE(ByVal str As String)
+        str = str.Replace("'", "''")
         dvJ.RowFilter = "(yomikata Like '" & StrConv(str, VbStrConv.Hiragana, 1041) & "') OR (kanji LIKE '" & StrConv(str, VbStrConv.Hiragana, 1041) & "') OR (yomikata Like '" & StrConv(str, VbStrConv.Katakana, 1041) & "') OR (kanji LIKE '" & StrConv(str, VbStrConv.Katakana, 1041) & "')"
         If dvJ.Count > 0 Then
             chkJap = True

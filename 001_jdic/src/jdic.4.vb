@@ -22,22 +22,25 @@ Partial Public Class jdic
             Pic = Nothing
             Dim i As Integer
 
-            If reader.HasRows Then
-                ToolTip1.SetToolTip(PictureBox1, "Click image to see Full Size.")
-                While reader.Read()
-                    Pic = reader("Picture")
-                    ' The stream is kept open, because Image.FromStream needs its stream alive for
-                    ' as long as the image is used.
-                    MyStream = New System.IO.MemoryStream(Pic)
-                    PictureBox1.Image = System.Drawing.Image.FromStream(MyStream)
-                    PictureBox1.BringToFront()
-                End While
-            Else
-                PictureBox1.SendToBack()
-                ToolTip1.SetToolTip(PictureBox1, "")
-            End If
+            Try
+                If reader.HasRows Then
+                    ToolTip1.SetToolTip(PictureBox1, "Click image to see Full Size.")
+                    While reader.Read()
+                        Pic = reader("Picture")
+                        ' The stream is kept open, because Image.FromStream needs its stream alive for
+                        ' as long as the image is used.
+                        MyStream = New System.IO.MemoryStream(Pic)
+                        PictureBox1.Image = System.Drawing.Image.FromStream(MyStream)
+                        PictureBox1.BringToFront()
+                    End While
+                Else
+                    PictureBox1.SendToBack()
+                    ToolTip1.SetToolTip(PictureBox1, "")
+                End If
 
-            reader.Close()
+            Finally
+                reader.Close()
+            End Try
         End Sub
 
     ''' <summary>
@@ -121,8 +124,7 @@ Partial Public Class jdic
                 Exit Sub
             End If
             Cursor.Current = Cursors.WaitCursor
-            ' The connection is closed while Qsearch runs. It is reopened only if the dialog
-            ' returns without an exception, since the empty Catch skips the Open.
+            ' The connection is closed while Qsearch runs, and opened again however it ends.
             myConn.Close()
             Try
                 Dim QS As New Qsearch
@@ -138,9 +140,10 @@ Partial Public Class jdic
                 End If
 
                 QS.ShowDialog()
-                myConn.Open()
             Catch ex As Exception
-
+                MsgBox(ex.Message)
+            Finally
+                myConn.Open()
             End Try
         End If
     End Sub
@@ -214,7 +217,7 @@ Partial Public Class jdic
                     ' Quotes are doubled so that names containing ' stay inside the SQL literal.
                     sql = "SELECT picture FROM [JPicture] WHERE (yomikata Like '" & Replace(CStr(chkNull(DataGrid1.Item(RowIndex, 1))), "'", "''") & "') AND (kanji LIKE '" & Replace(Kanji, "'", "''") & "')"
                 Else
-                    sql = "SELECT picture FROM [JPicture] WHERE (yomikata Like '" & Replace(reading, "'", "''") & "')"
+                    sql = "SELECT picture FROM [JPicture] WHERE (yomikata Like '" & Replace(CStr(chkNull(DataGrid1.Item(RowIndex, 1))), "'", "''") & "')"
                 End If
                 QueryPicture(sql)
             End If
@@ -456,8 +459,8 @@ Partial Public Class jdic
 
     Private Sub rdo_first_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdo_equal.CheckedChanged, rdo_first.CheckedChanged, rdo_last.CheckedChanged, rdo_all.CheckedChanged
 
-        ' Unlike the Enter path, the text is searched as typed, without toHiragana.
-        If cmbSearch.Text.Trim() <> "" Then search(cmbSearch.Text.Trim())
+        ' As on Enter, romaji is converted to hiragana first.
+        If cmbSearch.Text.Trim() <> "" Then search(JapanClass.Romaji.toHiragana(cmbSearch.Text.Trim()))
     End Sub
 
     Private Sub lblMean_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -275,7 +275,7 @@ Public Class jouyou
         Dim ttip As String = "   " & lbl_kanji.Text & vbCrLf & Label2.Text & "  " & lbl_on.Text & vbCrLf & Label3.Text & "  " & lbl_kun.Text
         ToolTip1.SetToolTip(lbl_kun, ttip)
     End Sub
-    Private Sub lbl_kanji_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl_stroke.MouseHover
+    Private Sub lbl_kanji_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl_kanji.MouseHover
         Dim ttip As String = "   " & lbl_kanji.Text & vbCrLf & Label2.Text & "  " & lbl_on.Text & vbCrLf & Label3.Text & "  " & lbl_kun.Text
         ToolTip1.SetToolTip(lbl_kanji, ttip)
     End Sub
@@ -406,7 +406,8 @@ Public Class jouyou
 
     ''' <summary>
     ''' Downloads the image at URL. On success it resets the title for the current lang; on failure
-    ''' it appends the error to the title. A lang other than 1 to 3 leaves the title untouched.
+    ''' it clears the picture and appends the error to the title. A lang other than 1 to 3 leaves
+    ''' the title untouched.
     ''' </summary>
     Private Sub LoadGIF()
         Try
@@ -430,6 +431,7 @@ Public Class jouyou
             End Select
 
         Catch ex As Exception
+            pic_kanji.Image = Nothing
             Select Case lang
                 Case 1
                     Me.Text = "โจโยคันจิ" & " - " & ex.Message
@@ -445,7 +447,7 @@ Public Class jouyou
 
     ''' <summary>
     ''' Shows the Picture blob of the matching row. With several rows, the last one wins. Errors
-    ''' from ExecuteReader reach the caller; errors after that are swallowed.
+    ''' from ExecuteReader reach the caller; errors after that clear the picture.
     ''' </summary>
     Sub QueryPicture(ByVal sql As String)
         JoyoCmd = New OleDbCommand(sql, JoyoConn)
@@ -474,7 +476,8 @@ Public Class jouyou
             End If
 
         Catch ex As Exception
-
+            ' An unreadable picture is cleared, so the caller falls back to the web image.
+            pic_kanji.Image = Nothing
         Finally
             ' Closing the reader in Finally frees JoyoConn for the next picture query.
             JoyoReader.Close()
