@@ -30,7 +30,7 @@ Public Class PGSearch
             myConn.Close()
             change_font_size(cmb_font.Text)
         Catch ex As Exception
-            MessageBox.Show(ex.Message & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Please check file or re-install software again.", "Database File Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message & vbCrLf & vbCrLf & "Please check file or re-install software again.", "Database File Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
             myConn.Close()
         Finally
         End Try
@@ -75,7 +75,7 @@ Public Class PGSearch
                         ' NotFound means raw characters were output last, with no line break, so a
                         ' found entry starts on a new line. Found entries already end with CRLF.
                         If NotFound = True Then
-                            txt_Thai.Text &= Chr(13) & Chr(10) & strFound
+                            txt_Thai.Text &= vbCrLf & strFound
                         Else
                             txt_Thai.Text &= strFound
                         End If
@@ -115,18 +115,18 @@ Public Class PGSearch
             ' Columns are read by position: 0 key, 1 reading, 2 meaning. The reading is left out
             ' when it equals the key.
             If row.ItemArray(0) = row.ItemArray(1) Then
-                TWord = TWord & row.ItemArray(0) & "  " & row.ItemArray(2) & Chr(13) & Chr(10)
+                TWord = TWord & row.ItemArray(0) & "  " & row.ItemArray(2) & vbCrLf
             Else
-                TWord = TWord & row.ItemArray(0) & " [" & row.ItemArray(1) & " ] " & row.ItemArray(2) & Chr(13) & Chr(10)
+                TWord = TWord & row.ItemArray(0) & " [" & row.ItemArray(1) & " ] " & row.ItemArray(2) & vbCrLf
             End If
             row = Nothing
         Else
             For i = 0 To DvJ.Count - 1
                 Thairow = DvJ.Item(i).Row
                 If Thairow.ItemArray(0) = Thairow.ItemArray(1) Then
-                    TWord = TWord & Thairow.ItemArray(0) & "  " & Thairow.ItemArray(2) & Chr(13) & Chr(10)
+                    TWord = TWord & Thairow.ItemArray(0) & "  " & Thairow.ItemArray(2) & vbCrLf
                 Else
-                    TWord = TWord & Thairow.ItemArray(0) & " [" & Thairow.ItemArray(1) & " ] " & Thairow.ItemArray(2) & Chr(13) & Chr(10)
+                    TWord = TWord & Thairow.ItemArray(0) & " [" & Thairow.ItemArray(1) & " ] " & Thairow.ItemArray(2) & vbCrLf
                 End If
                 Thairow = Nothing
             Next
@@ -135,11 +135,11 @@ Public Class PGSearch
     End Function
 
     Private Sub LoadDataView()
-        Dim dachar As OleDbDataAdapter
+        Dim da As OleDbDataAdapter
         Dim strCom As String
         strCom = "SELECT * FROM J"
-        dachar = New OleDbDataAdapter(strCom, myConn)
-        dachar.Fill(DS, "J")
+        da = New OleDbDataAdapter(strCom, myConn)
+        da.Fill(DS, "J")
         DvJ.Table = DS.Tables("J")
         DvJ.Table.TableName = "J"
     End Sub
