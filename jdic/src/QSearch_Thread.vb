@@ -34,7 +34,7 @@ Public Class QSearch_Thread
                 While True
                     dtCount = dtCount + 1
                     SyncLock Me
-                        frm.lbl_msg.Text = "Processing Data " & CStr(t) & " of " & CStr(tot)
+                        frm.lbl_msg.Text = "Processing Data " & t & " of " & tot
                         ' Repaints only every 200 passes.
                         If dtCount Mod 200 = 0 Then
                             frm.lbl_msg.Refresh()

@@ -69,7 +69,7 @@ Public Class Qsearch
     End Sub
     Public Sub process_Query()
         ' The term is copied out first because sql is then reused for the query text.
-        Me.lblWord.Text = sql.ToString
+        Me.lblWord.Text = sql
         Dim i As Integer
         Dim rFound As Long = 0
 

@@ -251,7 +251,7 @@ Public Class jouyou
         Dim i As Integer = 0
 
         ListView1.Items.Clear()
-        lbl_kanji_found.Text = "結果　" & CInt(ds.Tables(0).Rows.Count) & "  字"
+        lbl_kanji_found.Text = "結果　" & ds.Tables(0).Rows.Count & "  字"
         For Each row In ds.Tables(0).Rows
             lvItem = ListView1.Items.Add(row(0))
 
@@ -453,12 +453,7 @@ Public Class jouyou
         JoyoCmd = New OleDbCommand(sql, JoyoConn)
         Dim JoyoReader As OleDbDataReader
         Dim myByte() As Byte = Nothing
-        Dim myLength As Integer
         Dim myMemoryStream As MemoryStream
-
-        Dim fs As FileStream
-        Dim r As StreamReader
-        Dim w As StreamWriter
 
         JoyoReader = JoyoCmd.ExecuteReader()
         Try
