@@ -216,34 +216,34 @@ Partial Public Class jdic
     ''' an empty string.
     ''' </summary>
     Public Sub insertData(ByVal str As String)
-        Dim str1 As String = "INSERT INTO [last] ( word ) VALUES(?);"
-        Dim str2 As String = "SELECT * FROM [last] where (word = ?)"
-        Dim str3 As String = ""
+        Dim insertSql As String = "INSERT INTO [last] ( word ) VALUES(?);"
+        Dim selectSql As String = "SELECT * FROM [last] where (word = ?)"
+        Dim deleteSql As String = ""
         Dim cmd As OleDbCommand
         Dim myReader As OleDbDataReader
         Dim num As Byte = 0
         Dim delWord As Object = Nothing
 
-        cmd = New OleDbCommand(str2, myConn)
+        cmd = New OleDbCommand(selectSql, myConn)
         cmd.Parameters.AddWithValue("@word", If(str, ""))
         myReader = cmd.ExecuteReader
         If (myReader.HasRows) Then
-            str3 = "DELETE FROM [last] where (word = ?)"
+            deleteSql = "DELETE FROM [last] where (word = ?)"
             delWord = If(str, "")
         End If
         ' The reader is closed before the DELETE runs on the same connection.
         myReader.Close() : cmd.Dispose()
-        If str3 <> "" Then
-            myCmd = New OleDbCommand(str3, myConn)
+        If deleteSql <> "" Then
+            myCmd = New OleDbCommand(deleteSql, myConn)
             myCmd.Parameters.AddWithValue("@word", delWord)
             myCmd.ExecuteNonQuery()
         End If
 
         'เช็คว่า ถ้าเกินกว่า 10 รายการ ลบออกทันที
-        str2 = "SELECT * FROM [last] order by ID DESC"
-        cmd = New OleDbCommand(str2, myConn)
+        selectSql = "SELECT * FROM [last] order by ID DESC"
+        cmd = New OleDbCommand(selectSql, myConn)
         myReader = cmd.ExecuteReader
-        str3 = ""
+        deleteSql = ""
         Do While myReader.Read
             ' The first nine rows, newest first, are kept. Each later row overwrites delWord,
             ' so only the oldest row read is deleted. With ten rows stored, the tenth is
@@ -251,20 +251,20 @@ Partial Public Class jdic
             If num < 9 Then
                 num += 1
             Else
-                str3 = "DELETE FROM [last] where (word = ?)"
+                deleteSql = "DELETE FROM [last] where (word = ?)"
                 delWord = myReader.Item("word")
             End If
         Loop
         myReader.Close() : cmd.Dispose()
-        If str3 <> "" Then
-            myCmd = New OleDbCommand(str3, myConn)
+        If deleteSql <> "" Then
+            myCmd = New OleDbCommand(deleteSql, myConn)
             myCmd.Parameters.AddWithValue("@word", delWord)
             myCmd.ExecuteNonQuery()
         End If
 
         ' A failed insert is ignored, so a search never fails because of the recent list.
         Try
-            cmd = New OleDbCommand(str1, myConn)
+            cmd = New OleDbCommand(insertSql, myConn)
             cmd.Parameters.AddWithValue("@word", If(str, ""))
             cmd.ExecuteNonQuery()
         Catch ex As Exception
@@ -412,7 +412,6 @@ Partial Public Class jdic
         t.Size = New Size(65, 24)
         t.Left = PosX
         t.Top = PosY
-        t.Text = 0
         t.Text = value
         t.ReadOnly = True
     End Sub
@@ -522,8 +521,8 @@ Partial Public Class jdic
                 Me.MenuThai.Checked = True
                 Me.MenuJapan.Checked = False
                 Me.MenuEnglish.Checked = False
-                If DBType = 2 Then Me.Text = "พจนานุกรมญี่ปุ่น-อังกฤษ (เวอร์ชัน 1.95)" _
-                Else Me.Text = "พจนานุกรมไทย-ญี่ปุ่น ญี่ปุ่น-ไทย (เวอร์ชัน 1.95)"
+                If DBType = 2 Then Me.Text = "พจนานุกรมญี่ปุ่น-อังกฤษ (เวอร์ชัน " & version & ")" _
+                Else Me.Text = "พจนานุกรมไทย-ญี่ปุ่น ญี่ปุ่น-ไทย (เวอร์ชัน " & version & ")"
                 MenuOption.Text = "ออพชั่น"
                 MenuUser.Text = "เพิ่ม/แก้ไขคำศัพท์"
                 MenuFont.Text = "แก้ไขตัวอักษร"
@@ -551,8 +550,8 @@ Partial Public Class jdic
                 Me.MenuThai.Checked = False
                 Me.MenuJapan.Checked = True
                 Me.MenuEnglish.Checked = False
-                If DBType = 2 Then Me.Text = "和英辞書 （バージョン 1.95）" _
-                Else Me.Text = "タイー日、日ータイ辞書 （バージョン 1.95）"
+                If DBType = 2 Then Me.Text = "和英辞書 （バージョン " & version & "）" _
+                Else Me.Text = "タイー日、日ータイ辞書 （バージョン " & version & "）"
                 Me.MenuOption.Text = "オプション"
                 Me.MenuUser.Text = "単語を加算/修正"
                 Me.MenuFont.Text = "フォントプロッパーティー"
@@ -581,8 +580,8 @@ Partial Public Class jdic
                 Me.MenuThai.Checked = False
                 Me.MenuJapan.Checked = False
                 Me.MenuEnglish.Checked = True
-                If DBType = 2 Then Me.Text = "Japanese-English Dictionary (version 1.95)" _
-                Else Me.Text = "Japanese-Thai/Thai-Japanese Dictionary (version 1.95)"
+                If DBType = 2 Then Me.Text = "Japanese-English Dictionary (version " & version & ")" _
+                Else Me.Text = "Japanese-Thai/Thai-Japanese Dictionary (version " & version & ")"
                 MenuOption.Text = "Option"
                 MenuUser.Text = "Add/Remove Word"
                 MenuFont.Text = "Font Properties"

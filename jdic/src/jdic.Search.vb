@@ -20,7 +20,6 @@ Partial Public Class jdic
 
             reader = myCmd.ExecuteReader()
             Pic = Nothing
-            Dim i As Integer
 
             Try
                 If reader.HasRows Then
@@ -201,7 +200,7 @@ Partial Public Class jdic
             If Kanji = "" Or Kanji = reading Then
                 lblWord.Text = reading
             Else
-                lblWord.Text = reading & " 【 " & CStr(Kanji) & " 】"
+                lblWord.Text = reading & " 【 " & Kanji & " 】"
             End If
 
 
@@ -310,7 +309,7 @@ Partial Public Class jdic
         Dim rws As Integer = 135
         Dim min_width As Integer = 368
         Dim ges_width As Integer
-        If DataGrid1.Size.Width <= 368 Then
+        If DataGrid1.Size.Width <= min_width Then
             DataGridTextBoxColumn1.Width = min
             DataGridTextBoxColumn2.Width = min
             DataGridTextBoxColumn3.Width = rws
@@ -326,9 +325,9 @@ Partial Public Class jdic
         ' The connection stays closed while PGSearch is shown, and it is reopened before this form
         ' reappears.
         myConn.Close()
-        Dim frm2 As New PGSearch
+        Dim frm As New PGSearch
         Me.Hide()
-        frm2.ShowDialog()
+        frm.ShowDialog()
         myConn.Open()
         Me.Show()
     End Sub
@@ -443,14 +442,11 @@ Partial Public Class jdic
 
 
         If rdo_last.Checked Then
-            str = "%" & str
-            Return str
+            Return "%" & str
         ElseIf rdo_first.Checked Then
-            str = str & "%"
-            Return str
+            Return str & "%"
         ElseIf rdo_all.Checked Then
-            str = "%" & str & "%"
-            Return str
+            Return "%" & str & "%"
         End If
 
         ' Reached only when no option is checked, and the text is then matched exactly.
