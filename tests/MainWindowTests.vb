@@ -111,12 +111,17 @@ Public Class MainWindowTests
     <Fact>
     Sub PickedGridRowIsShown()
         Dim main As jdic = OpenMain()
+        ' The empty grid is entered and left, on a fresh start and after a search that finds nothing.
+        main.DataGrid1.Focus()
+        main.cmbSearch.Focus()
         main.rdo_first.Checked = True
         Search(main, "nihon")
         main.DataGrid1.CurrentCell = New DataGridCell(2, 0)
         Assert.Equal("にほんじん 【 日本人 】", main.lblWord.Text)
         ' After a search that finds nothing, the grid draws the rows of the next one, and a click takes a row.
         Search(main, "zzz")
+        main.DataGrid1.Focus()
+        main.cmbSearch.Focus()
         Search(main, "ne")
         Assert.Equal(2, main.DataGrid1.VisibleRowCount)
         main.DataGrid1.Focus()

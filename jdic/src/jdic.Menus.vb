@@ -113,6 +113,9 @@ Partial Public Class jdic
     ''' DS. The filter on an empty reading keeps rows hidden until FilterJT sets a real filter.
     ''' </summary>
     Private Sub LoadDataViewJT()
+        ' The grid is bound anew to the reloaded view, as in search: Mono's DataGrid keeps the rows
+        ' of a view whose table changes, and can't be left while it has no data source.
+        DataGrid1.DataSource = Nothing
         DS.Clear()
         DS.Tables.Clear()
         Dim strSQL_J As String = "SELECT * FROM J"
@@ -126,6 +129,7 @@ Partial Public Class jdic
         dvT.Table.TableName = "T"
         dvJ.Table.TableName = "J"
         dvJ.RowFilter = "(yomikata = '')"
+        DataGrid1.DataSource = dvJ
     End Sub
 
     Private Sub FilterJT(ByVal str As String)
@@ -148,10 +152,10 @@ Partial Public Class jdic
             chkJap = False
             dvT.RowFilter = "(thai Like '" & str & "')"
             dvT.Sort = "thai"
+            DataGrid1.DataSource = dvT
             If dvT.Count = 0 Then
                 lblFound.Text = "0"
             Else
-                DataGrid1.DataSource = dvT
                 lblFound.Text = Format(dvT.Count, "##,##0")
                 ShowWord(0)
             End If
@@ -159,6 +163,7 @@ Partial Public Class jdic
     End Sub
 
     Private Sub LoadDataViewJE()
+        DataGrid1.DataSource = Nothing
         DS.Clear()
         DS.Tables.Clear()
         Dim strSQL_J As String = "SELECT * FROM J"
@@ -167,6 +172,7 @@ Partial Public Class jdic
         dvJ.Table = DS.Tables("J")
         dvJ.Table.TableName = "J"
         dvJ.RowFilter = "(yomikata = '')"
+        DataGrid1.DataSource = dvJ
     End Sub
 
     ''' <summary>
@@ -182,6 +188,7 @@ Partial Public Class jdic
             lblFound.Text = Format(dvJ.Count, "##,##0")
             ShowWord(0)
         Else
+            DataGrid1.DataSource = dvJ
             lblFound.Text = "0"
         End If
     End Sub

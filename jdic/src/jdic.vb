@@ -1310,9 +1310,11 @@ Partial Public Class jdic
 
 	''' <summary>
 	''' A new DataView has no Table. dvJ and dvT return no rows until a table is assigned.
+	''' They add no rows, as the grid is read-only: Mono's DataGrid, entered while it shows no
+	''' rows, would otherwise edit a new row it does not draw.
 	''' </summary>
-	Private dvJ As New DataView
-	Private dvT As New DataView
+	Private dvJ As New DataView With {.AllowNew = False}
+	Private dvT As New DataView With {.AllowNew = False}
 	''' <summary>
 	''' This is separate from the designer's DataSet1, so filling one does not fill the other.
 	''' </summary>
